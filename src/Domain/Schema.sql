@@ -1,0 +1,72 @@
+-- The store of this page: applied by Store.Open when the database is new (it holds no table yet).
+
+-- Patients are registered by another part of the hospital's system; these few let the page open a visit.
+CREATE TABLE PATIENT (
+    PTC_PTNO TEXT PRIMARY KEY,
+    PTC_PTNAME TEXT NOT NULL,
+    PTC_SEX TEXT NOT NULL,
+    PTN_YEARAGE INTEGER
+);
+INSERT INTO PATIENT (PTC_PTNO, PTC_PTNAME, PTC_SEX, PTN_YEARAGE) VALUES
+    ('P0001', 'Anita Menon', 'F', 31),
+    ('P0002', 'Rajesh Menon', 'M', 36),
+    ('P0003', 'Fathima Rahman', 'F', 28),
+    ('P0004', 'Joseph Thomas', 'M', 40);
+
+-- One out-patient consultation a visit of a patient with a doctor.
+CREATE TABLE OP_CONSULT (
+    OPN_KEY INTEGER PRIMARY KEY AUTOINCREMENT,
+    OPN_PTNO TEXT NOT NULL REFERENCES PATIENT (PTC_PTNO),
+    OPN_VISITSLNO TEXT NOT NULL,
+    OPN_DOCODE TEXT NOT NULL,
+    OPN_VISITDATE DATETIME NOT NULL,
+    OPN_USERCODE TEXT,
+    OPN_CANCELLED TEXT NOT NULL DEFAULT 'N'
+);
+
+-- The infertility history recorded in a consultation.
+CREATE TABLE INFERTILITY (
+    OPN_KEY INTEGER PRIMARY KEY REFERENCES OP_CONSULT (OPN_KEY),
+    INFERTILITY TEXT,
+    IN_HUSNAME TEXT,
+    IN_HUSOCC TEXT,
+    IN_HUSEDU TEXT,
+    IN_HUSAGE TEXT,
+    IN_WIFENAME TEXT,
+    IN_WIFEOCC TEXT,
+    IN_WIFEEDU TEXT,
+    IN_WIFEAGE TEXT,
+    IN_MYEAR TEXT,
+    IN_MMONTH TEXT,
+    IN_TYEAR TEXT,
+    IN_TMONTH TEXT,
+    IN_LMPDATE DATETIME,
+    IN_PAIN TEXT,
+    IN_CLOT TEXT,
+    IN_PRESS TEXT,
+    IN_PRESSDATA TEXT,
+    IN_DM TEXT,
+    IN_DMDATA TEXT,
+    IN_DB TEXT,
+    IN_DBDATA TEXT,
+    IN_THYROID TEXT,
+    IN_THYROIDDATA TEXT,
+    IN_ILLNESS TEXT,
+    IN_ILLNESSDATA TEXT,
+    IN_FROM TEXT
+);
+
+-- Its obstetric history rows, P1 to P6.
+CREATE TABLE INFERTILITY_OBST (
+    OPN_KEY INTEGER NOT NULL REFERENCES INFERTILITY (OPN_KEY),
+    OBST_SLNO INTEGER NOT NULL,
+    OBST_SPONTANIOUS TEXT,
+    OBST_TREATED TEXT,
+    OBST_UPT TEXT,
+    OBST_SCAN TEXT,
+    OBST_DC TEXT,
+    OBST_LBIRTH TEXT,
+    OBST_SEX TEXT,
+    OBST_AGE TEXT,
+    PRIMARY KEY (OPN_KEY, OBST_SLNO)
+);
