@@ -13,6 +13,7 @@ Namespace ASP
     <System.Runtime.CompilerServices.CompilerGlobalScope()>
     Public Class emr_infertilitymedical_aspx
         Inherits Global.EMR_InfertilityMedical
+        Implements System.Web.SessionState.IRequiresSessionState
 
         Private Shared __initialized As Boolean
         Private Shared __stringResource As Object
