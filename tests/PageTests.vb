@@ -65,12 +65,16 @@ Public Class PageTests
         Return client.SendAsync(request).Result.Content.ReadAsStringAsync().Result
     End Function
 
+    Private Shared Function Input(ByVal html As String, ByVal id As String) As String
+        Return Regex.Match(html, "<input\b[^>]*\bid=""" & id & """[^>]*>").Value
+    End Function
+
     Private Shared Function Value(ByVal html As String, ByVal id As String) As String
-        Return Attribute(Regex.Match(html, "<input\b[^>]*\bid=""" & id & """[^>]*>").Value, "value")
+        Return Attribute(Input(html, id), "value")
     End Function
 
     Private Shared Function Checked(ByVal html As String, ByVal id As String) As Boolean
-        Return Regex.Match(html, "<input\b[^>]*\bid=""" & id & """[^>]*>").Value.Contains("checked=")
+        Return Input(html, id).Contains("checked=")
     End Function
 
     ''' <summary>Fills the obstetric row n as the page's script does: the visible cell and its hidden field.</summary>

@@ -41,19 +41,16 @@ Namespace Cylaza.Mediware.CAS.Domain
                         opnKey = Store.Command(connection, "SELECT last_insert_rowid()").ExecuteScalar()
                     End If
                     Dim command As Mono.Data.Sqlite.SqliteCommand = Store.Command(connection, sql, "@OPN_KEY", opnKey, "@IN_FROM", from)
-                    For Each field As String In Fields
-                        command.Parameters.AddWithValue("@" & field, If(CallByName(dto, field, CallType.Get), DBNull.Value))
-                    Next
+                    AddValues(command, Fields, dto)
                     ' The page doubles each single quote of this text, as for a quoted SQL literal; the
                     ' value is a parameter here, so it is stored as typed.
                     command.Parameters("@IN_ILLNESSDATA").Value = dto.IN_ILLNESSDATA.Replace("''", "'")
                     command.ExecuteNonQuery()
                     Store.Command(connection, "DELETE FROM INFERTILITY_OBST WHERE OPN_KEY = @opnKey", "@opnKey", opnKey).ExecuteNonQuery()
+                    Dim obstSql As String = "INSERT INTO INFERTILITY_OBST (OPN_KEY, " & String.Join(", ", ObstFields) & ") VALUES (@OPN_KEY, @" & String.Join(", @", ObstFields) & ")"
                     For Each row As Core.InfertilityObstDto In obstRows
-                        command = Store.Command(connection, "INSERT INTO INFERTILITY_OBST (OPN_KEY, " & String.Join(", ", ObstFields) & ") VALUES (@OPN_KEY, @" & String.Join(", @", ObstFields) & ")", "@OPN_KEY", opnKey)
-                        For Each field As String In ObstFields
-                            command.Parameters.AddWithValue("@" & field, If(CallByName(row, field, CallType.Get), DBNull.Value))
-                        Next
+                        command = Store.Command(connection, obstSql, "@OPN_KEY", opnKey)
+                        AddValues(command, ObstFields, row)
                         command.ExecuteNonQuery()
                     Next
                     transaction.Commit()
@@ -64,5 +61,12 @@ Namespace Cylaza.Mediware.CAS.Domain
                 End Try
             End Using
         End Function
+
+        ''' <summary>Adds a parameter @FIELD for each field, from the property of that name; Nothing is stored as NULL.</summary>
+        Private Shared Sub AddValues(ByVal command As Mono.Data.Sqlite.SqliteCommand, ByVal fields() As String, ByVal source As Object)
+            For Each field As String In fields
+                command.Parameters.AddWithValue("@" & field, If(CallByName(source, field, CallType.Get), DBNull.Value))
+            Next
+        End Sub
     End Class
 End Namespace
