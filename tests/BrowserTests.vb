@@ -65,7 +65,8 @@ Public Class BrowserTests
         Click("#selp1age option[value='4']")
         Click("#p2spontconception", 2)
         Click("#p2upt", 2)
-        Click("#btSave")
+        ' Alt+S (the WebDriver key U+E00A held down) in the husband's name field, as the button's label says.
+        Type("#txthusname", ChrW(&HE00A) & "s")
         Dim saved As Stopwatch = Stopwatch.StartNew()
         Do Until Run("return $('#divSaveMessage').is(':visible');") OrElse saved.Elapsed.TotalSeconds > 10
             Threading.Thread.Sleep(100)
