@@ -35,11 +35,15 @@ Public Class DomainTests
         Return infertility.GetObst_Data("P0001", visitNo, CStr(Consultation().OpnKey), "D01")
     End Function
 
+    Private Function CreateWithTwoRows() As Boolean
+        Return infertility.Create(NewRecord("Rajesh Menon"), Consultation(), New List(Of InfertilityObstDto) From {NewRow("1", "Yes"), NewRow("2", "No")}, New List(Of InfertilitySemenDto), "MED")
+    End Function
+
     <Fact>
     Public Sub CreateMakesTheVisitsConsultationAndStoresTheRecordWithItsRows()
         Assert.Equal(0L, Consultation().OpnKey)
 
-        Assert.True(infertility.Create(NewRecord("Rajesh Menon"), Consultation(), New List(Of InfertilityObstDto) From {NewRow("1", "Yes"), NewRow("2", "No")}, New List(Of InfertilitySemenDto), "MED"))
+        Assert.True(CreateWithTwoRows())
 
         Dim opnKey As Long = Consultation().OpnKey
         Assert.NotEqual(0L, opnKey)
@@ -58,7 +62,7 @@ Public Class DomainTests
 
     <Fact>
     Public Sub UpdateRewritesTheRecordAndReplacesItsRows()
-        infertility.Create(NewRecord("Rajesh Menon"), Consultation(), New List(Of InfertilityObstDto) From {NewRow("1", "Yes"), NewRow("2", "No")}, New List(Of InfertilitySemenDto), "MED")
+        CreateWithTwoRows()
         Dim changed As InfertilityDto = NewRecord("Rajesh K Menon")
         changed.IN_LMPDATE = Nothing
 
@@ -74,7 +78,7 @@ Public Class DomainTests
 
     <Fact>
     Public Sub CreateOfASecondRecordInOneConsultationIsRefusedAndChangesNothing()
-        infertility.Create(NewRecord("Rajesh Menon"), Consultation(), New List(Of InfertilityObstDto) From {NewRow("1", "Yes"), NewRow("2", "No")}, New List(Of InfertilitySemenDto), "MED")
+        CreateWithTwoRows()
 
         Assert.False(infertility.Create(NewRecord("Someone Else"), Consultation(), New List(Of InfertilityObstDto) From {NewRow("5", "No")}, New List(Of InfertilitySemenDto), "MED"))
 
