@@ -1,25 +1,23 @@
 Partial Class EMR_InfertilityMedical
     Inherits System.Web.UI.Page
     Protected Sub Page_Load(ByVal sender As Object, ByVal e As System.EventArgs) Handles Me.Load
-        If (Not (IsPostBack)) Then
-            If (Not IsPostBack) Then
-                Dim objGenFunction As GenFunction = New GenFunction
-                objGenFunction.CheckSession()
-                btnPrint.Visible = False
+        If (Not IsPostBack) Then
+            Dim objGenFunction As GenFunction = New GenFunction
+            objGenFunction.CheckSession()
+            btnPrint.Visible = False
 
-                FillNameage()
+            FillNameage()
 
 
-                LoadData()
-                hdnchanged.Value = "N"
-                RunScript("disablecontrols();")
-
-            Else
-                hdnchanged.Value = "1"
-            End If
-
+            LoadData()
+            hdnchanged.Value = "N"
             RunScript("disablecontrols();")
+
+        Else
+            hdnchanged.Value = "1"
         End If
+
+        RunScript("disablecontrols();")
     End Sub
 
     Public Function FillNameage() As Boolean
@@ -442,6 +440,7 @@ Partial Class EMR_InfertilityMedical
             Dim objGenFunction As GenFunction = objGen
             objGenFunction.AddToLogFile("Method : " + System.Reflection.MethodBase.GetCurrentMethod().Name + " , Exception: " + ex.Message + " Exception Path : " + System.Web.HttpContext.Current.Request.RawUrl,
                                         ex, "", "")
+            RunScript("ShowError('Error','Failed to save data.');disablecontrols();")
             Return False
         End Try
     End Function

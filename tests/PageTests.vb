@@ -95,7 +95,7 @@ Public Class PageTests
     Public Sub SaveStoresANewRecordThatOpensAgainAndSaveAgainReplacesIt()
         Dim answer As String = Save(Url("P0001"), {"txthusname", "Rajesh Menon", "ftype", "12", "txtlmp", "20/11/2026", "chkdm", "on", "txtdm", "Type 2",
                                                    "chkill", "on", "txtotherillness", "Mother's asthma", "pain", "S", "clot", "H"}.
-                                                   Concat(Row(1, "Yes", "FH", "4")).Concat(Row(2, "No", "Molar", "")).ToArray())
+                                                   Concat(Row(1, "Yes", "FH", "4")).Concat(Row(2, "No", "Molar", "")).Concat(Row(6, "Yes", "Left Ectopic", "")).ToArray())
         Assert.Contains("ShowSuccess();NextPage();", answer)
 
         Dim page As String = Open(Url("P0001"))
@@ -105,6 +105,7 @@ Public Class PageTests
         Assert.Contains(">Mother&#39;s asthma</textarea>", page)
         Assert.Equal({"Yes", "Yes", "FH", "4", "No", "Molar"},
                      {Value(page, "p1spontconception"), Value(page, "hdnp1spconception"), Value(page, "hdnp1scan"), Value(page, "hdnp1age"), Value(page, "p2spontconception"), Value(page, "hdnp2scan")})
+        Assert.Matches("<option selected=""selected"" value=""Left Ectopic""[^>]*>Left Ectopic</option>", Regex.Match(page, "<select[^>]*id=""p6selscan"".*?</select>", RegexOptions.Singleline).Value)
 
         Assert.Contains("ShowSuccess();", Save(Url("P0001"), {"txthusname", "Rajesh K Menon", "p2spontconception", "", "hdnp2spconception", ""}.Concat(Row(3, "No", "FP", "2")).ToArray()))
 
@@ -120,7 +121,7 @@ Public Class PageTests
 
     <Fact>
     Public Sub ABadVisitDateStoresNothing()
-        Save(Url("P0001", "31/02/2026"), "txthusname", "Rajesh Menon")
+        Assert.Contains("ShowError('Error','Failed to save data.')", Save(Url("P0001", "31/02/2026"), "txthusname", "Rajesh Menon"))
         Assert.Equal("Y", Value(Open(Url("P0001")), "hdnnew"))
     End Sub
 

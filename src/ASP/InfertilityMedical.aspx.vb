@@ -1767,7 +1767,7 @@ Namespace ASP
             Dim item As New ListItem()
             item.Value = "Left Ectopic"
             CType(item, IAttributeAccessor).SetAttribute("class", "scan")
-            item.Text = "Ectopic"
+            item.Text = "Left Ectopic"
             Return item
         End Function
 
