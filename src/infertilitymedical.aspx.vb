@@ -258,9 +258,8 @@ Partial Class EMR_InfertilityMedical
 
             Return True
         Catch ex As Exception
-            Dim objGenFunction As GenFunction = objgen
-            objGenFunction.AddToLogFile("Method : " + System.Reflection.MethodBase.GetCurrentMethod().Name + " , Exception: " + ex.Message + " Exception Path : " + System.Web.HttpContext.Current.Request.RawUrl,
-                                        ex, "", "")
+            objgen.AddToLogFile("Method : " + System.Reflection.MethodBase.GetCurrentMethod().Name + " , Exception: " + ex.Message + " Exception Path : " + System.Web.HttpContext.Current.Request.RawUrl,
+                                ex, "", "")
             Return False
         End Try
     End Function
@@ -437,9 +436,8 @@ Partial Class EMR_InfertilityMedical
             RunScript("disablecontrols();")
             Return True
         Catch ex As Exception
-            Dim objGenFunction As GenFunction = objGen
-            objGenFunction.AddToLogFile("Method : " + System.Reflection.MethodBase.GetCurrentMethod().Name + " , Exception: " + ex.Message + " Exception Path : " + System.Web.HttpContext.Current.Request.RawUrl,
-                                        ex, "", "")
+            objGen.AddToLogFile("Method : " + System.Reflection.MethodBase.GetCurrentMethod().Name + " , Exception: " + ex.Message + " Exception Path : " + System.Web.HttpContext.Current.Request.RawUrl,
+                                ex, "", "")
             RunScript("ShowError('Error','Failed to save data.');disablecontrols();")
             Return False
         End Try
