@@ -280,7 +280,7 @@ Partial Class EMR_InfertilityMedical
 
         ObjOpcbll = New Cylaza.Mediware.CAS.Domain.OpConsultBLL()
         Dim dtVisit As DateTime
-        Dim dtInvoiceDate As DateTime
+        Dim dtLmpDate As DateTime
         Try
             objDto.VisitSlno = Request("VisitNo")
             objDto.PtNo = Request("Pt_No")
@@ -309,8 +309,8 @@ Partial Class EMR_InfertilityMedical
             objDto.IN_TYEAR = txttforyear.Value
             objDto.IN_TMONTH = txttformonth.Value
 
-            If (objGen.ConvertToDate(txtlmp.Value.Trim(), dtInvoiceDate, "dd/MM/yyyy")) Then
-                objDto.IN_LMPDATE = dtInvoiceDate
+            If (objGen.ConvertToDate(txtlmp.Value.Trim(), dtLmpDate, "dd/MM/yyyy")) Then
+                objDto.IN_LMPDATE = dtLmpDate
             Else
                 objDto.IN_LMPDATE = Nothing
             End If
