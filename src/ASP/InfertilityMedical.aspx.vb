@@ -1883,7 +1883,7 @@ Namespace ASP
             Return ctrl
         End Function
 
-        ' Other illness
+        ' Medical history
 
         <DebuggerNonUserCode()>
         Private Function __BuildControllblpressure() As HtmlGenericControl
@@ -2583,7 +2583,7 @@ Namespace ASP
             ' resource chunk.
             parser.AddParsedSubObject(Me.CreateResourceBasedLiteralControl(2739, 687, True))
 
-            ' Other illness
+            ' Medical history
             Dim lblpressureCtrl As HtmlGenericControl = Me.__BuildControllblpressure()
             parser.AddParsedSubObject(lblpressureCtrl)
             parser.AddParsedSubObject(New LiteralControl("</td>" & vbCrLf & "                                <td style=""width:10%;"">" & vbCrLf & "                                    "))
